@@ -52,8 +52,7 @@ Public Class SpinEdit
     Protected Overrides Sub ValidateEditText()
         Dim typed As Decimal
         UserEdit = False
-        If Decimal.TryParse(Text, typed) Then Value = InRange(typed)
-        UpdateEditText()
+        If Decimal.TryParse(Text, typed) Then Value = InRange(typed) Else UpdateEditText()
     End Sub
 
     Protected Overrides Sub UpdateEditText()
